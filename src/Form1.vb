@@ -5,7 +5,8 @@ Public Class Form1
     Private Sub SP_DataReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles sp.DataReceived
         If rbAuto.Checked = True Then 'if reading in automatic mode then
             Dim InputBuffer As String = Nothing 'add stuff to the buffer
-            While True
+            ' Mono's ReadExisting waits for new bytes when none are left, so the loop ends once the port's buffer is empty.
+            While sp.BytesToRead > 0
                 Dim tempBuffer As String = sp.ReadExisting()
                 ' Like treats Nothing as an empty pattern, so this matches only when ReadExisting
                 ' returned no characters and the receive buffer is drained.
@@ -77,6 +78,10 @@ Public Class Form1
 
     Private Sub rbAuto_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbAuto.CheckedChanged
         btnManualRead.Enabled = False 'disable the button if auto reading is supported that way the user will not messs with the flow of reading
+    End Sub
+
+    Private Sub btnManualRead_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnManualRead.Click
+        If sp.BytesToRead > 0 Then Display(sp.ReadExisting()) 'add what the port has received to the output
     End Sub
 
     Private Sub btnClearBuffer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClearBuffer.Click

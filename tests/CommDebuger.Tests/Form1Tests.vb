@@ -1,0 +1,150 @@
+' Drives the real Form1 and Config through their controls, on the port /dev/ttyUSB0 of
+' stubs/serial-device, whose other end the tests hold as the device.
+Public Class Form1Tests
+    Implements IDisposable
+
+    Private Shared ReadOnly Settings As ApplicationSettingsBase =
+        GetType(CommDebuger.Form1).Assembly.GetType("CommDebuger.My.MySettings").GetProperty("Default").GetValue(Nothing)
+    Private ReadOnly form As New CommDebuger.Form1
+    Private ReadOnly device As New SerialPort(Environment.GetEnvironmentVariable("SERIAL_DEVICE")) With {.ReadTimeout = 5000}
+
+    Public Sub New()
+        form.Show()
+        device.Open()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        form.Dispose()
+        device.Close()
+    End Sub
+
+    Private Function Find(Of T As Control)(ByVal name As String) As T
+        Return form.Controls.Find(name, True).Single()
+    End Function
+
+    Private Function Output() As String
+        Return Find(Of TextBox)("txtOutput").Text
+    End Function
+
+    Private Function Port() As SerialPort
+        Return PortsOf(form).Single()
+    End Function
+
+    Private Sub OpenPort()
+        Find(Of ComboBox)("spList").SelectedItem = "/dev/ttyUSB0"
+        Find(Of Button)("btnOpen").PerformClick()
+        Port.DiscardInBuffer() 'what an earlier test left unread
+    End Sub
+
+    'sends through the Write box and returns what the device side receives
+    Private Function Send(ByVal text As String) As String
+        Find(Of TextBox)("txtWrite").Text = text
+        Find(Of Button)("Button2").PerformClick()
+        Dim received = ""
+        While received.Length <= text.Length
+            received &= ChrW(device.ReadChar())
+        End While
+        Return received
+    End Function
+
+    'has the device send a line and, once it has arrived, raises DataReceived on another thread as the host does
+    Private Sub DeviceSendsLine()
+        device.Write("line" & vbCr)
+        Dim deadline = Now.AddSeconds(5)
+        While Port.BytesToRead < 5 AndAlso Now < deadline
+            Thread.Sleep(20)
+        End While
+        Dim host As New Thread(Sub() RaiseDataReceived(Port)) With {.IsBackground = True}
+        host.Start()
+        host.Join(2000)
+        Application.DoEvents()
+    End Sub
+
+    'opens Config from its button and saves the value there; returns what the dialog showed
+    Private Function UseConfig(ByVal value As String) As String
+        Dim shown As String = Nothing
+        Dim timer As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler timer.Tick,
+            Sub()
+                Dim dialog = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Name = "Config")
+                If dialog Is Nothing Then Return
+                timer.Stop()
+                shown = dialog.Controls("txtEndChar").Text
+                dialog.Controls("txtEndChar").Text = value
+                CType(dialog.Controls("btnSave"), Button).PerformClick()
+            End Sub
+        timer.Start()
+        Find(Of Button)("btnConfig").PerformClick()
+        timer.Dispose()
+        Return shown
+    End Function
+
+    <Fact> Public Sub StartsWithTheDetectedPortsAndAutomaticReading()
+        Dim ports = Find(Of ComboBox)("spList")
+        Assert.Equal(SerialPort.GetPortNames().OrderBy(Function(p) p), ports.Items.Cast(Of String).OrderBy(Function(p) p))
+        Assert.Contains("/dev/ttyUSB0", ports.Items.Cast(Of String))
+        Assert.Equal(0, ports.SelectedIndex)
+        Assert.False(Find(Of Button)("btnManualRead").Enabled)
+    End Sub
+
+    <Fact> Public Sub ClearBufferEmptiesTheOutput()
+        Find(Of TextBox)("txtOutput").Text = "old"
+        Find(Of Button)("btnClearBuffer").PerformClick()
+        Assert.Equal("", Output)
+    End Sub
+
+    <Fact> Public Sub OpenPortThenSendEndsTheTextWithACarriageReturn()
+        OpenPort()
+        Assert.True(Port.IsOpen)
+        Assert.False(Find(Of Button)("btnOpen").Enabled)
+        Assert.True(Find(Of Button)("btnClose").Enabled)
+        Assert.Equal("hello" & vbCr, Send("hello"))
+    End Sub
+
+    <Fact> Public Sub ClosePortClosesItAndEnablesOpenPortAgain()
+        OpenPort()
+        Find(Of Button)("btnClose").PerformClick()
+        Assert.False(Port.IsOpen)
+        Assert.True(Find(Of Button)("btnOpen").Enabled)
+        Assert.False(Find(Of Button)("btnClose").Enabled)
+    End Sub
+
+    <Fact> Public Sub ClosingTheWindowClosesThePort()
+        OpenPort()
+        Dim sp = Port
+        form.Close()
+        Assert.False(sp.IsOpen)
+    End Sub
+
+    <Fact> Public Sub ConfigShowsTheStoredEndCharacterAndSendEndsWithTheSavedOne()
+        Dim stored = Settings("endChar")
+        Try
+            OpenPort()
+            Assert.Equal(CStr(stored), UseConfig("10"))
+            Assert.Equal("hi" & vbLf, Send("hi"))
+            Assert.Equal("10", UseConfig(CStr(stored)))
+        Finally
+            Settings("endChar") = stored
+            Settings.Save()
+        End Try
+    End Sub
+
+    <Fact> Public Sub AutomaticReadingShowsWhatTheDeviceSends()
+        OpenPort()
+        DeviceSendsLine()
+        Dim deadline = Now.AddSeconds(5)
+        While Output() = "" AndAlso Now < deadline
+            Application.DoEvents()
+        End While
+        Assert.Equal("line" & vbCr, Output)
+    End Sub
+
+    <Fact> Public Sub ManualReadingShowsWhatTheDeviceSendsOnlyOnManualGetBuffer()
+        OpenPort()
+        Find(Of RadioButton)("rdManual").Checked = True
+        DeviceSendsLine()
+        Assert.Equal("", Output)
+        Find(Of Button)("btnManualRead").PerformClick()
+        Assert.Equal("line" & vbCr, Output)
+    End Sub
+End Class
