@@ -47,13 +47,19 @@ Public Class Form1Tests
         Return received
     End Function
 
+    'waits up to 5 s, handling the window's messages, until the condition holds
+    Private Sub WaitUntil(ByVal condition As Func(Of Boolean))
+        Dim deadline = Now.AddSeconds(5)
+        While Not condition() AndAlso Now < deadline
+            Application.DoEvents()
+            Thread.Sleep(20)
+        End While
+    End Sub
+
     'has the device send a line and, once it has arrived, raises DataReceived on another thread as the host does
     Private Sub DeviceSendsLine()
         device.Write("line" & vbCr)
-        Dim deadline = Now.AddSeconds(5)
-        While Port.BytesToRead < 5 AndAlso Now < deadline
-            Thread.Sleep(20)
-        End While
+        WaitUntil(Function() Port.BytesToRead >= 5)
         Dim host As New Thread(Sub() RaiseDataReceived(Port)) With {.IsBackground = True}
         host.Start()
         host.Join(2000)
@@ -132,10 +138,7 @@ Public Class Form1Tests
     <Fact> Public Sub AutomaticReadingShowsWhatTheDeviceSends()
         OpenPort()
         DeviceSendsLine()
-        Dim deadline = Now.AddSeconds(5)
-        While Output() = "" AndAlso Now < deadline
-            Application.DoEvents()
-        End While
+        WaitUntil(Function() Output() <> "")
         Assert.Equal("line" & vbCr, Output)
     End Sub
 
