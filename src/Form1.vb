@@ -39,20 +39,28 @@ Public Class Form1
     End Sub
 
     Private Sub btnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpen.Click
-        If sp.IsOpen = True Then ' because i realy don't know why i have chosen to close the port and restart it, in the case that I run the bnOpen_Click method the second time
-            MessageBox.Show("Poert Is alredy open, we will restart it!") 'this also allows me to change opt without needing to close the port
-            ' PortName cannot be changed while the port is open, so the port is closed before the
-            ' new settings are applied.
-            sp.Close() 'close the port
-            sp.PortName = spList.SelectedItem.ToString 'set the new port name from the active port comboBox
-            ' The text is converted to an integer here, so text that is not a number throws.
-            sp.BaudRate = txtBoundRate.Text 'set the baud rate
-            sp.Open() 'reopen the port
-        Else 'if we have not yet opened the port the set the port name and baud rate
-            sp.PortName = spList.SelectedItem.ToString
-            sp.BaudRate = txtBoundRate.Text
-            sp.Open()
+        If spList.SelectedItem Is Nothing Then 'no port was detected, or the name typed is not one of them
+            MessageBox.Show("No serial port is available!")
+            Exit Sub
         End If
+        Try
+            If sp.IsOpen = True Then ' because i realy don't know why i have chosen to close the port and restart it, in the case that I run the bnOpen_Click method the second time
+                MessageBox.Show("Poert Is alredy open, we will restart it!") 'this also allows me to change opt without needing to close the port
+                ' PortName cannot be changed while the port is open, so the port is closed before the
+                ' new settings are applied.
+                sp.Close() 'close the port
+                sp.PortName = spList.SelectedItem.ToString 'set the new port name from the active port comboBox
+                ' The text is converted to an integer here, so text that is not a number throws.
+                sp.BaudRate = txtBoundRate.Text 'set the baud rate
+                sp.Open() 'reopen the port
+            Else 'if we have not yet opened the port the set the port name and baud rate
+                sp.PortName = spList.SelectedItem.ToString
+                sp.BaudRate = txtBoundRate.Text
+                sp.Open()
+            End If
+        Catch ex As Exception 'the baud rate is not a number, or the port cannot be opened
+            MessageBox.Show(ex.Message)
+        End Try
         If sp.IsOpen = True Then 'if the port can open then we want to let the user close this comm sess with out closeing the app
             btnClose.Enabled = True
             btnOpen.Enabled = False
@@ -66,6 +74,10 @@ Public Class Form1
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        If sp.IsOpen = False Then 'nothing can be written before a port is open
+            MessageBox.Show("Open a port first!")
+            Exit Sub
+        End If
         ' NewLine must be set before WriteLine, because WriteLine appends it after the text. An
         ' endChar of 13 sends the text followed by a carriage return.
         sp.NewLine = Chr(My.Settings.endChar) 'The following line just needed to be ran so that every instruction after runs smootly and my methode of changing endg byte only works if I do this line first

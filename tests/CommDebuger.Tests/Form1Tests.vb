@@ -85,6 +85,26 @@ Public Class Form1Tests
         Return shown
     End Function
 
+    'does the click while a timer closes each message box that it shows; returns their texts
+    Private Function Messages(ByVal click As Action) As List(Of String)
+        Dim shown As New List(Of String)
+        Dim timer As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler timer.Tick,
+            Sub()
+                For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+                    shown.Add(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
+                    box.Close()
+                Next
+            End Sub
+        timer.Start()
+        Try
+            click()
+        Finally
+            timer.Dispose() 'a timer left running would close the next test's message boxes
+        End Try
+        Return shown
+    End Function
+
     <Fact> Public Sub StartsWithTheDetectedPortsAndAutomaticReading()
         Dim ports = Find(Of ComboBox)("spList")
         Assert.Equal(SerialPort.GetPortNames().OrderBy(Function(p) p), ports.Items.Cast(Of String).OrderBy(Function(p) p))
@@ -100,11 +120,26 @@ Public Class Form1Tests
     End Sub
 
     <Fact> Public Sub OpenPortThenSendEndsTheTextWithACarriageReturn()
+        Assert.Equal({"Open a port first!"}, Messages(AddressOf Find(Of Button)("Button2").PerformClick))
         OpenPort()
         Assert.True(Port.IsOpen)
         Assert.False(Find(Of Button)("btnOpen").Enabled)
         Assert.True(Find(Of Button)("btnClose").Enabled)
         Assert.Equal("hello" & vbCr, Send("hello"))
+    End Sub
+
+    <Fact> Public Sub OpenPortReportsWhatStopsItAndLeavesThePortClosed()
+        Dim ports = Find(Of ComboBox)("spList")
+        Dim open As Action = AddressOf Find(Of Button)("btnOpen").PerformClick
+        Find(Of TextBox)("txtBoundRate").Text = "fast"
+        Assert.Contains("fast", Messages(open).Single())
+        Find(Of TextBox)("txtBoundRate").Text = "9600"
+        ports.SelectedIndex = ports.Items.Add("/dev/ttyUSB9") 'a port that was unplugged after the start
+        Assert.Single(Messages(open))
+        ports.Items.Clear() 'no port detected
+        Assert.Equal({"No serial port is available!"}, Messages(open))
+        Assert.False(Port.IsOpen)
+        Assert.True(Find(Of Button)("btnOpen").Enabled)
     End Sub
 
     <Fact> Public Sub ClosePortClosesItAndEnablesOpenPortAgain()
@@ -129,6 +164,13 @@ Public Class Form1Tests
             Assert.Equal(CStr(stored), UseConfig("10"))
             Assert.Equal("hi" & vbLf, Send("hi"))
             Assert.Equal("10", UseConfig(CStr(stored)))
+            Dim config As New CommDebuger.Config
+            config.Show()
+            config.Controls("txtEndChar").Text = "LF"
+            Assert.Contains("LF", Messages(AddressOf CType(config.Controls("btnSave"), Button).PerformClick).Single())
+            Assert.True(config.Visible) 'open for a number
+            Assert.Equal(stored, Settings("endChar"))
+            config.Dispose()
         Finally
             Settings("endChar") = stored
             Settings.Save()
