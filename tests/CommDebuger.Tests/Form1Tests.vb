@@ -66,42 +66,42 @@ Public Class Form1Tests
         Application.DoEvents()
     End Sub
 
+    'does the click while a timer runs the tick every 100 ms, to answer the dialogs that the click shows
+    Private Sub Answering(ByVal click As Action, ByVal tick As Action)
+        Dim timer As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub() tick()
+        timer.Start()
+        Try
+            click()
+        Finally
+            timer.Dispose() 'a timer left running would answer the next test's dialogs
+        End Try
+    End Sub
+
     'opens Config from its button and saves the value there; returns what the dialog showed
     Private Function UseConfig(ByVal value As String) As String
         Dim shown As String = Nothing
-        Dim timer As New System.Windows.Forms.Timer With {.Interval = 100}
-        AddHandler timer.Tick,
+        Answering(AddressOf Find(Of Button)("btnConfig").PerformClick,
             Sub()
                 Dim dialog = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Name = "Config")
-                If dialog Is Nothing Then Return
-                timer.Stop()
+                If dialog Is Nothing OrElse shown IsNot Nothing Then Return
                 shown = dialog.Controls("txtEndChar").Text
                 dialog.Controls("txtEndChar").Text = value
                 CType(dialog.Controls("btnSave"), Button).PerformClick()
-            End Sub
-        timer.Start()
-        Find(Of Button)("btnConfig").PerformClick()
-        timer.Dispose()
+            End Sub)
         Return shown
     End Function
 
-    'does the click while a timer closes each message box that it shows; returns their texts
+    'does the click while closing each message box that it shows; returns their texts
     Private Function Messages(ByVal click As Action) As List(Of String)
         Dim shown As New List(Of String)
-        Dim timer As New System.Windows.Forms.Timer With {.Interval = 100}
-        AddHandler timer.Tick,
+        Answering(click,
             Sub()
                 For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
                     shown.Add(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
                     box.Close()
                 Next
-            End Sub
-        timer.Start()
-        Try
-            click()
-        Finally
-            timer.Dispose() 'a timer left running would close the next test's message boxes
-        End Try
+            End Sub)
         Return shown
     End Function
 
