@@ -36,7 +36,7 @@ Partial Class Form1
         Me.rdManual = New System.Windows.Forms.RadioButton
         Me.rbAuto = New System.Windows.Forms.RadioButton
         Me.GroupBox3 = New System.Windows.Forms.GroupBox
-        Me.Button2 = New System.Windows.Forms.Button
+        Me.btnSend = New System.Windows.Forms.Button
         Me.txtWrite = New System.Windows.Forms.TextBox
         Me.Label3 = New System.Windows.Forms.Label
         Me.btnConfig = New System.Windows.Forms.Button
@@ -193,7 +193,7 @@ Partial Class Form1
         '
         Me.GroupBox3.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.GroupBox3.Controls.Add(Me.Button2)
+        Me.GroupBox3.Controls.Add(Me.btnSend)
         Me.GroupBox3.Controls.Add(Me.txtWrite)
         Me.GroupBox3.Location = New System.Drawing.Point(6, 232)
         Me.GroupBox3.Name = "GroupBox3"
@@ -202,15 +202,15 @@ Partial Class Form1
         Me.GroupBox3.TabStop = False
         Me.GroupBox3.Text = "Write to Port"
         '
-        'Button2
+        'btnSend
         '
-        Me.Button2.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.Button2.Location = New System.Drawing.Point(572, 17)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(75, 23)
-        Me.Button2.TabIndex = 1
-        Me.Button2.Text = "Send"
-        Me.Button2.UseVisualStyleBackColor = True
+        Me.btnSend.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnSend.Location = New System.Drawing.Point(572, 17)
+        Me.btnSend.Name = "btnSend"
+        Me.btnSend.Size = New System.Drawing.Size(75, 23)
+        Me.btnSend.TabIndex = 1
+        Me.btnSend.Text = "Send"
+        Me.btnSend.UseVisualStyleBackColor = True
         '
         'txtWrite
         '
@@ -274,7 +274,7 @@ Partial Class Form1
     Friend WithEvents rbAuto As System.Windows.Forms.RadioButton
     Friend WithEvents txtOutput As System.Windows.Forms.TextBox
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
-    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents btnSend As System.Windows.Forms.Button
     Friend WithEvents txtWrite As System.Windows.Forms.TextBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents btnClose As System.Windows.Forms.Button

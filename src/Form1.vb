@@ -73,7 +73,7 @@ Public Class Form1
         btnOpen.Enabled = True
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub btnSend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSend.Click
         If sp.IsOpen = False Then 'nothing can be written before a port is open
             MessageBox.Show("Open a port first!")
             Exit Sub

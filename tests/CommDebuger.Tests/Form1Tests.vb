@@ -39,7 +39,7 @@ Public Class Form1Tests
     'sends through the Write box and returns what the device side receives
     Private Function Send(ByVal text As String) As String
         Find(Of TextBox)("txtWrite").Text = text
-        Find(Of Button)("Button2").PerformClick()
+        Find(Of Button)("btnSend").PerformClick()
         Dim received = ""
         While received.Length <= text.Length
             received &= ChrW(device.ReadChar())
@@ -120,7 +120,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact> Public Sub OpenPortThenSendEndsTheTextWithACarriageReturn()
-        Assert.Equal({"Open a port first!"}, Messages(AddressOf Find(Of Button)("Button2").PerformClick))
+        Assert.Equal({"Open a port first!"}, Messages(AddressOf Find(Of Button)("btnSend").PerformClick))
         OpenPort()
         Assert.True(Port.IsOpen)
         Assert.False(Find(Of Button)("btnOpen").Enabled)
