@@ -27,7 +27,7 @@ Partial Class Form1
         Me.btnOpen = New System.Windows.Forms.Button
         Me.Label2 = New System.Windows.Forms.Label
         Me.Label1 = New System.Windows.Forms.Label
-        Me.txtBoundRate = New System.Windows.Forms.TextBox
+        Me.txtBaudRate = New System.Windows.Forms.TextBox
         Me.spList = New System.Windows.Forms.ComboBox
         Me.GroupBox2 = New System.Windows.Forms.GroupBox
         Me.btnClearBuffer = New System.Windows.Forms.Button
@@ -57,7 +57,7 @@ Partial Class Form1
         Me.GroupBox1.Controls.Add(Me.btnOpen)
         Me.GroupBox1.Controls.Add(Me.Label2)
         Me.GroupBox1.Controls.Add(Me.Label1)
-        Me.GroupBox1.Controls.Add(Me.txtBoundRate)
+        Me.GroupBox1.Controls.Add(Me.txtBaudRate)
         Me.GroupBox1.Controls.Add(Me.spList)
         Me.GroupBox1.Location = New System.Drawing.Point(6, 0)
         Me.GroupBox1.Name = "GroupBox1"
@@ -102,13 +102,13 @@ Partial Class Form1
         Me.Label1.TabIndex = 10
         Me.Label1.Text = "Baud Rate:"
         '
-        'txtBoundRate
+        'txtBaudRate
         '
-        Me.txtBoundRate.Location = New System.Drawing.Point(289, 15)
-        Me.txtBoundRate.Name = "txtBoundRate"
-        Me.txtBoundRate.Size = New System.Drawing.Size(65, 20)
-        Me.txtBoundRate.TabIndex = 9
-        Me.txtBoundRate.Text = "9600"
+        Me.txtBaudRate.Location = New System.Drawing.Point(289, 15)
+        Me.txtBaudRate.Name = "txtBaudRate"
+        Me.txtBaudRate.Size = New System.Drawing.Size(65, 20)
+        Me.txtBaudRate.TabIndex = 9
+        Me.txtBaudRate.Text = "9600"
         '
         'spList
         '
@@ -264,7 +264,7 @@ Partial Class Form1
     Friend WithEvents sp As System.IO.Ports.SerialPort
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents txtBoundRate As System.Windows.Forms.TextBox
+    Friend WithEvents txtBaudRate As System.Windows.Forms.TextBox
     Friend WithEvents spList As System.Windows.Forms.ComboBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents btnOpen As System.Windows.Forms.Button

@@ -51,11 +51,11 @@ Public Class Form1
                 sp.Close() 'close the port
                 sp.PortName = spList.SelectedItem.ToString 'set the new port name from the active port comboBox
                 ' The text is converted to an integer here, so text that is not a number throws.
-                sp.BaudRate = txtBoundRate.Text 'set the baud rate
+                sp.BaudRate = txtBaudRate.Text 'set the baud rate
                 sp.Open() 'reopen the port
             Else 'if we have not yet opened the port the set the port name and baud rate
                 sp.PortName = spList.SelectedItem.ToString
-                sp.BaudRate = txtBoundRate.Text
+                sp.BaudRate = txtBaudRate.Text
                 sp.Open()
             End If
         Catch ex As Exception 'the baud rate is not a number, or the port cannot be opened

@@ -131,9 +131,9 @@ Public Class Form1Tests
     <Fact> Public Sub OpenPortReportsWhatStopsItAndLeavesThePortClosed()
         Dim ports = Find(Of ComboBox)("spList")
         Dim open As Action = AddressOf Find(Of Button)("btnOpen").PerformClick
-        Find(Of TextBox)("txtBoundRate").Text = "fast"
+        Find(Of TextBox)("txtBaudRate").Text = "fast"
         Assert.Contains("fast", Messages(open).Single())
-        Find(Of TextBox)("txtBoundRate").Text = "9600"
+        Find(Of TextBox)("txtBaudRate").Text = "9600"
         ports.SelectedIndex = ports.Items.Add("/dev/ttyUSB9") 'a port that was unplugged after the start
         Assert.Single(Messages(open))
         ports.Items.Clear() 'no port detected
